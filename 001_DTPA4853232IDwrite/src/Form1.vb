@@ -48,6 +48,15 @@ Public Class Form1
         InitializeComponent()
 
         ' 在 InitializeComponent() 呼叫之後加入任何初始設定。
+        ' CRC表只算一次: 反射多項式 0xA001
+        ReDim crcarray(255)
+        For n As Integer = 0 To 255
+            Dim c As Integer = n
+            For b As Integer = 1 To 8
+                If (c And 1) = 1 Then c = (c >> 1) Xor &HA001 Else c = c >> 1
+            Next
+            crcarray(n) = c
+        Next
     End Sub
 
     Private Sub serialRead()
