@@ -115,7 +115,8 @@ Public Class Form1Fixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Invoke(New Action(AddressOf Form.Close))
-        peerLine.Kill()
+        ' Terminated, not killed, so that socat removes its links.
+        Process.Start("kill", CStr(peerLine.Id)).WaitForExit()
     End Sub
 
 End Class
