@@ -230,10 +230,15 @@ Public Class Form1Tests
                     ui.AwaitCheck()
                     Return ui.Text("LB_TEMPREAD")
                 End Function
-            Dim good As Byte() = {112, 1, 0, 0, 0, 0, 0, 0}
-            Dim crc As Integer = CInt(ui.Form.CalcCRC16(good, 3))
-            good(4) = CByte(crc >> 8)
-            good(5) = CByte(crc And &HFF)
+            Dim replyFrom As Func(Of Byte, Byte()) =
+                Function(station As Byte)
+                    Dim reply As Byte() = {station, 1, 0, 0, 0, 0, 0, 0}
+                    Dim crc As Integer = CInt(ui.Form.CalcCRC16(reply, 3))
+                    reply(4) = CByte(crc >> 8)
+                    reply(5) = CByte(crc And &HFF)
+                    Return reply
+                End Function
+            Dim good As Byte() = replyFrom(112)
             Assert.Equal("112號站寫入成功", read(good))
 
             Dim badCrc As Byte() = CType(good.Clone(), Byte())
@@ -241,11 +246,7 @@ Public Class Form1Tests
             Assert.Equal("112號站寫入失敗", read(badCrc))
             Assert.Equal("112號站寫入失敗", read(good.Concat({CByte(0)}).ToArray()))
 
-            Dim otherStation As Byte() = {128, 1, 0, 0, 0, 0, 0, 0}
-            crc = CInt(ui.Form.CalcCRC16(otherStation, 3))
-            otherStation(4) = CByte(crc >> 8)
-            otherStation(5) = CByte(crc And &HFF)
-            Assert.Equal("112號站寫入失敗", read(otherStation))
+            Assert.Equal("112號站寫入失敗", read(replyFrom(128)))
         End Using
     End Sub
 
