@@ -412,11 +412,11 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(1417, 651)
+        Me.Controls.Add(Me.GroupBox_COM)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.GroupBox_NOTICE)
         Me.Controls.Add(Me.GroupBox_ID_RW)
         Me.Controls.Add(Me.GroupBox_ID_Config)
-        Me.Controls.Add(Me.GroupBox_COM)
         Me.Font = New System.Drawing.Font("微軟正黑體", 15.0!)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = DirectCast(resources.GetObject("$this.Icon"), System.Drawing.Icon)

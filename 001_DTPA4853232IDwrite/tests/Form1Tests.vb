@@ -148,6 +148,12 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub OpenAndClosePort_SetTheStatusAndReportAnUnusableChoice()
+        ' The port group lies in front, where the mouse reaches 開啟連接埠.
+        Assert.Equal("GroupBox_COM", ui.OnUi(Function()
+                                                 Dim open As Button = ui.Find(Of Button)("Bt_COM_OPEN")
+                                                 Dim centre = ui.Form.PointToClient(open.PointToScreen(New Drawing.Point(open.Width \ 2, open.Height \ 2)))
+                                                 Return ui.Form.GetChildAtPoint(centre).Name
+                                             End Function))
         ui.OpenPort(Form1Fixture.StationPort)
         ui.Click("Bt_COM_CLOSE")
         Assert.Equal("未連線", ui.Text("_LB_COM_STATUS"))
