@@ -126,6 +126,9 @@ Rescan:
                 End If
             End If
         Catch ex As Exception
+            ' A frame cut short by the failure is dropped, so the next frame starts counting at 0.
+            i = 0
+            tmplist.Clear()
         End Try
         ' Every exception is swallowed and the loop restarts, so closing the port mid-read never
         ' ends this thread.
@@ -321,7 +324,7 @@ Rescan:
 
             ' 啟動事件1
         Catch ex As Exception
-
+            Dim button As DialogResult = MessageBox.Show(ex.ToString())
         End Try
     End Sub
 
