@@ -11,7 +11,7 @@ Partial Public Class ChildForm_Read
         ' caller, the last byte checked is _dataLength - 6.
         For i1 = 5 To ilen - 2
             i2 = (ucCRCHi Xor idata(i1)) And &HFFI
-            ucCRCHi = ((ucCRCHi \ 256) Xor _crcTable(i2)) And &HFFI
+            ucCRCHi = ((ucCRCHi \ 256) Xor _crcTable(i2)) And &HFFFFI
         Next
         Return ucCRCHi
     End Function
@@ -27,16 +27,18 @@ Partial Public Class ChildForm_Read
                         _bytesAvailable = SerialPort1.BytesToRead
                         _receiveBuffer = New Byte(_bytesAvailable - 1) {}
                         Dim iTemp1 As Integer = SerialPort1.Read(_receiveBuffer, 0, _bytesAvailable)
-                        _receivedBytes.AddRange(_receiveBuffer)
-                        ' This is the running total of bytes appended since the last check, and
-                        ' VerifyFrameCrc compares it with _dataLength.
-                        _repeatCount += _bytesAvailable
+                        SyncLock _receivedBytes
+                            _receivedBytes.AddRange(_receiveBuffer)
+                            ' This is the running total of bytes appended since the last check, and
+                            ' VerifyFrameCrc compares it with _dataLength.
+                            _repeatCount += _bytesAvailable
+                        End SyncLock
                     End While
                 End If
             Catch ex As Exception
 
             End Try
-        Loop While False
+        Loop While True
 
     End Sub
 
@@ -90,29 +92,31 @@ Partial Public Class ChildForm_Read
 
     Private Function VerifyFrameCrc()
 
-        ' Only an exact byte count passes; a short reply or extra bytes discard everything
-        ' received and count as a failure.
-        If _repeatCount = _dataLength Then
-            _receivedBytes.CopyTo(0, _dataBuffer, 0, _dataLength)
-            _computedCrc = CalcCRC16(_dataBuffer, _dataLength - &H4I)
-            ' The received check value is two bytes, high byte first, at _dataLength - 4 and
-            ' _dataLength - 3.
-            _receivedCrc = _dataBuffer(_dataLength - &H4I)
-            _receivedCrc <<= &H8
-            _receivedCrc = _receivedCrc Or _dataBuffer(_dataLength - &H3I)
+        SyncLock _receivedBytes
+            ' Only an exact byte count passes; a short reply or extra bytes discard everything
+            ' received and count as a failure.
+            If _repeatCount = _dataLength Then
+                _receivedBytes.CopyTo(0, _dataBuffer, 0, _dataLength)
+                _computedCrc = CalcCRC16(_dataBuffer, _dataLength - &H4I)
+                ' The received check value is two bytes, high byte first, at _dataLength - 4 and
+                ' _dataLength - 3.
+                _receivedCrc = _dataBuffer(_dataLength - &H4I)
+                _receivedCrc <<= &H8
+                _receivedCrc = _receivedCrc Or _dataBuffer(_dataLength - &H3I)
 
-            _receivedBytes.Clear()
-            _repeatCount = 0
-            If _computedCrc = _receivedCrc Then
-                Return (1)
+                _receivedBytes.Clear()
+                _repeatCount = 0
+                If _computedCrc = _receivedCrc Then
+                    Return (1)
+                Else
+                    Return (0)
+                End If
             Else
+                _repeatCount = 0
+                _receivedBytes.Clear()
                 Return (0)
             End If
-        Else
-            _repeatCount = 0
-            _receivedBytes.Clear()
-            Return (0)
-        End If
+        End SyncLock
 
     End Function
 

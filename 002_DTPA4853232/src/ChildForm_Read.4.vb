@@ -18,8 +18,8 @@ Partial Public Class ChildForm_Read
 #Region "Function"
     ''' <summary>
     ''' Decodes the frame in _rawBytes into the sensor temperature and SourceValues, then refreshes
-    ''' the labels and grid and, if ticked, appends one log line. Any exception silently stops the
-    ''' rest of the method, including the log write.
+    ''' the labels and grid and, if ticked, appends one log line. Any exception stops the rest of
+    ''' the method, including the log write, and is shown to the user.
     ''' </summary>
     Private Sub ProcessPixelData()
         Dim j As UInt16
@@ -89,18 +89,19 @@ Partial Public Class ChildForm_Read
                 Try
                     _isEnabled = PackedResourceReader.ReadInt32(5568) <> 0
                     ' The file named by _comPortName is opened and closed for every frame. The
-                    ' Boolean chooses append or overwrite, and write failures are dropped.
+                    ' Boolean chooses append or overwrite, and a write failure is shown.
                     _logWriter = New StreamWriter(_comPortName, PackedResourceReader.ReadInt32(5572) <> 0, System.Text.Encoding.ASCII)
                     _logWriter.WriteLine(Strdata)
                     _logWriter.Flush()
                     _logWriter.Close()
                     _isEnabled = PackedResourceReader.ReadInt32(5576) <> 0
                 Catch ex As Exception
-
+                    Dim DR As DialogResult = MessageBox.Show(ex.ToString())
                 End Try
 
             End If
         Catch ex As Exception
+            Dim DR As DialogResult = MessageBox.Show(ex.ToString())
         End Try
 
         temp_int_i16 = PackedResourceReader.ReadInt32(5580)

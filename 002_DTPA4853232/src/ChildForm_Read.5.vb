@@ -111,9 +111,8 @@ Partial Public Class ChildForm_Read
             For element_x = 0 To 31
 
                 ' The reading is scaled by 1000 to match the Short thresholds, so 2.5 becomes
-                ' 2500. CShort throws OverflowException when the product falls outside -32768 to
-                ' 32767, which means readings beyond ±32.767.
-                SetColorByLevel(CShort(SourceValues(element) * 1000))
+                ' 2500. CInt keeps readings beyond ±32.767 from overflowing.
+                SetColorByLevel(CInt(SourceValues(element) * 1000))
                 element = element + 1
 
                 ' This uses the _pixelColor set by the SetColorByLevel call just above, so the two
@@ -142,15 +141,18 @@ Partial Public Class ChildForm_Read
         SCREEN_VIEW_3232.Image = _scale.Scale_Inter(bmp, color_temp)
         ' The highlight is drawn on a clone, so SCREEN_VIEW_3232 keeps an unmarked image. Each
         ' redraw starts clean and drops the old rectangle.
+        _chartImage.Dispose()
         _chartImage = BitmapCast.ToBitmap(SCREEN_VIEW_3232.Image.Clone())
         _cloneGraphics = Graphics.FromImage(_chartImage) ' 作成した図の入るBitMapオブジェクトから、新しいGraphicオブジェクトを作成
 
         ' Integer division snaps the corner to a multiple of 160. For example, 350 becomes 320, so
         ' the highlight covers a whole block.
         _cloneGraphics.DrawRectangle(_chartPen, (_chartWidth \ 160) * 160, (_chartHeight \ 160) * 160, 160, 160)
+        _cloneGraphics.Dispose()
 
         ' A copy is shown, so later drawing on _chartImage does not change what PictureBox_Clone
         ' displays.
+        If PictureBox_Clone.Image IsNot Nothing Then PictureBox_Clone.Image.Dispose()
         PictureBox_Clone.Image = New Bitmap(_chartImage)
         ''フラグがTrueの時には拡大画像を表示
         If (_autoScale = True) Then
@@ -162,9 +164,9 @@ Partial Public Class ChildForm_Read
             End Try
         End If
 
-        ' bmp was copied from this box's image above, so the picture is still available after the
-        ' control is disposed.
-        PictureBox_ORIGIN_3232.Dispose()
+        ' bmp is the copy taken from PictureBox_ORIGIN_3232 above; the box keeps its own image for
+        ' the next frame.
+        bmp.Dispose()
 
         color_temp = 1
 
@@ -182,19 +184,22 @@ Partial Public Class ChildForm_Read
         _chartHeight = pos_mouse.Y - PackedResourceReader.ReadInt32(6128)
 
 
-        _imageSize = ((_chartWidth \ 160) + (_chartHeight \ 160 * 64))
+        _imageSize = ((_chartWidth \ 160) + (_chartHeight \ 160 * 32))
+        _chartImage.Dispose()
         _chartImage = BitmapCast.ToBitmap(SCREEN_VIEW_3232.Image.Clone())
         _cloneGraphics = Graphics.FromImage(_chartImage) ' 作成した図の入るBitMapオブジェクトから、新しいGraphicオブジェクトを作成
 
         ' The corner snaps to a multiple of 160, the same as in RenderScaledImage, so the clicked
         ' block is outlined.
         _cloneGraphics.DrawRectangle(_chartPen, (_chartWidth \ 160) * 160, (_chartHeight \ 160) * 160, 160, 160)
+        _cloneGraphics.Dispose()
 
         LB_PIXELNUM.Text = _imageSize
         ' The format gives at least two whole digits and eight decimals, so 1.5 shows as
         ' "01.50000000".
         LB_PIXEL_POINT.Text = Format(SourceValues(_imageSize), "00.00000000").ToString
 
+        If PictureBox_Clone.Image IsNot Nothing Then PictureBox_Clone.Image.Dispose()
         PictureBox_Clone.Image = New Bitmap(_chartImage)
 
         PointReset.Reset(pos_mouse)

@@ -164,8 +164,10 @@ Partial Public Class ChildForm_Read
         ' Stopping first makes the Start below begin a fresh 100 ms interval measured from this
         ' send.
         Timer_Block.Stop()
-        _receivedBytes.Clear()
-        _repeatCount = 0
+        SyncLock _receivedBytes
+            _receivedBytes.Clear()
+            _repeatCount = 0
+        End SyncLock
         _packetIndex = 0
         ' Asks for 2 blocks per request, so 264 reply bytes are expected.
         _sequenceNumber = 2
@@ -190,7 +192,8 @@ Partial Public Class ChildForm_Read
         Bt_COM_OPEN.Enabled = True
         Bt_COM_CLOSE.Enabled = True
         BT_Request_Once.Enabled = True
-        Timer_Block.Enabled = True
+        Timer_Block.Enabled = False
+        Timer_skip.Stop()
         Timer_EN_BT.Interval = 200
         Timer_EN_BT.Start()
         MetroProgressSpinner1.Spinning = False

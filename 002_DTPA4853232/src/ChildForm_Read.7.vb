@@ -48,12 +48,12 @@ Partial Public Class ChildForm_Read
 		End Try
 
 
-		' Both views use 8bpp indexed bitmaps sized to their picture boxes, so each pixel is one
-		' byte indexing a palette.
-		_cloneBitmap = New Bitmap(SCREEN_VIEW_3232.Size.Width, SCREEN_VIEW_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format8bppIndexed)
+		' Both views use 32bpp ARGB bitmaps sized to their picture boxes, since SetPixel and
+		' Graphics.FromImage refuse indexed bitmaps.
+		_cloneBitmap = New Bitmap(SCREEN_VIEW_3232.Size.Width, SCREEN_VIEW_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 		SCREEN_VIEW_3232.Image = _cloneBitmap
 
-		_originBitmap = New Bitmap(PictureBox_ORIGIN_3232.Size.Width, PictureBox_ORIGIN_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format8bppIndexed)
+		_originBitmap = New Bitmap(PictureBox_ORIGIN_3232.Size.Width, PictureBox_ORIGIN_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 		PictureBox_ORIGIN_3232.Image = _originBitmap
 
 
@@ -73,7 +73,7 @@ Partial Public Class ChildForm_Read
 				Dim di As DirectoryInfo = Directory.CreateDirectory(_saveDirectory)
 			End If
 		Catch ex As Exception
-
+			Dim DR As DialogResult = MessageBox.Show(ex.ToString())
 		End Try
 
 
