@@ -17,10 +17,10 @@ Partial Public Class ChildForm_Read
     ''' started only once, so a later restart needs a new Thread.
     ''' </summary>
     Dim _captureThread As New System.Threading.Thread(AddressOf ReceiveSerialData)    '数据处理线程
-    Dim _rawBytes As Byte() = ByteArrayFactory.Create(PackedResourceReader.ReadInt32(7214))
+    Dim _rawBytes As Byte() = New Byte(PackedResourceReader.ReadInt32(7214) - 1) {}
     Dim _pollInterval As Integer = PackedResourceReader.ReadInt32(7218)
-    Dim _frameBuffer As Byte() = ByteArrayFactory.Create(PackedResourceReader.ReadInt32(7222))
-    Dim SourceValues As Single() = SingleArrayFactory.Create(PackedResourceReader.ReadInt32(7226))
+    Dim _frameBuffer As Byte() = New Byte(PackedResourceReader.ReadInt32(7222) - 1) {}
+    Dim SourceValues As Single() = New Single(PackedResourceReader.ReadInt32(7226) - 1) {}
     ''' <summary>
     ''' CByte throws OverflowException for a stored value outside 0 to 255.
     ''' </summary>
@@ -33,7 +33,7 @@ Partial Public Class ChildForm_Read
     Dim _elapsedSeconds As Double = PackedResourceReader.ReadDouble(7246)
     Dim _receivedBytes As New List(Of Byte)
     Dim _repeatCount As Integer = PackedResourceReader.ReadInt32(7254)
-    Dim _dataBuffer As Byte() = ByteArrayFactory.Create(PackedResourceReader.ReadInt32(7258))
+    Dim _dataBuffer As Byte() = New Byte(PackedResourceReader.ReadInt32(7258) - 1) {}
     Dim _chartImage As New Bitmap(PackedResourceReader.ReadInt32(7262), PackedResourceReader.ReadInt32(7266))
     Dim _chartPen As New Pen(Color.AliceBlue, PackedResourceReader.ReadSingle(7270))
     Dim _chartWidth As Integer = PackedResourceReader.ReadInt32(7274)
@@ -46,12 +46,12 @@ Partial Public Class ChildForm_Read
     ''' </summary>
     Dim _minRange As UInt16 = CUShort(PackedResourceReader.ReadInt32(7290))
     Dim _maxRange As UInt16 = CUShort(PackedResourceReader.ReadInt32(7294))
-    Dim _lookupTable As Short() = Int16ArrayFactory.Create(PackedResourceReader.ReadInt32(7298))
+    Dim _lookupTable As Short() = New Short(PackedResourceReader.ReadInt32(7298) - 1) {}
     Dim _autoScale As Boolean = PackedResourceReader.ReadInt32(7302) <> 0
     Dim _expansionToggled As Boolean = PackedResourceReader.ReadInt32(7306) <> 0
 
     Public Sub New()
-        Dim table As UInt16() = UInt16ArrayFactory.Create(PackedResourceReader.ReadInt32(6696))
+        Dim table As UInt16() = New UInt16(PackedResourceReader.ReadInt32(6696) - 1) {}
         PackedResourceReader.CopyPrefixedBlock(table, 6700)
         ' The CRC table is set before InitializeComponent, so it already exists while the
         ' components are being created.

@@ -71,7 +71,7 @@ Partial Public Class ChildForm_Read
             LB_PIXEL_POINT.Text = Format(SourceValues(_imageSize), StringResourceReader.ReadString(3105)).ToString
             If CheckBox_FILE_SAVE.CheckState = PackedResourceReader.ReadInt32(5516) Then
                 Dim writestr As String()
-                writestr = StringArrayFactory.Create(PackedResourceReader.ReadInt32(5520))
+                writestr = New String(PackedResourceReader.ReadInt32(5520) - 1) {}
                 writestr(PackedResourceReader.ReadInt32(5524)) = Format(_fileCounter, StringResourceReader.ReadString(3129))
                 writestr(PackedResourceReader.ReadInt32(5528)) = Format(DateTime.Now, StringResourceReader.ReadString(3146))
                 writestr(PackedResourceReader.ReadInt32(5532)) = StringResourceReader.ReadString(3187)
@@ -79,9 +79,9 @@ Partial Public Class ChildForm_Read
                 writestr(PackedResourceReader.ReadInt32(5540)) = StringResourceReader.ReadString(3194)
                 ' The line holds the counter, time stamp and sensor temperature, then each pixel
                 ' value followed by a separator.
-                Dim Strdata As String = StringArrayConcat.Concat(writestr)
+                Dim Strdata As String = String.Concat(writestr)
                 For i As Integer = PackedResourceReader.ReadInt32(5544) To PackedResourceReader.ReadInt32(5552) Step PackedResourceReader.ReadInt32(5548)
-                    Strdata = StringConcat3.Concat(Strdata, SourceValues(i).ToString, StringResourceReader.ReadString(3203))
+                    Strdata = String.Concat(Strdata, SourceValues(i).ToString, StringResourceReader.ReadString(3203))
                 Next
                 _fileCounter += PackedResourceReader.ReadInt32(5556)
                 ' The counter wraps back so its formatted width stays bounded.

@@ -142,7 +142,7 @@ Partial Public Class ChildForm_Read
         ' The highlight is drawn on a clone, so SCREEN_VIEW_3232 keeps an unmarked image. Each
         ' redraw starts clean and drops the old rectangle.
         _chartImage.Dispose()
-        _chartImage = BitmapCast.ToBitmap(SCREEN_VIEW_3232.Image.Clone())
+        _chartImage = DirectCast(SCREEN_VIEW_3232.Image.Clone(), Bitmap)
         _cloneGraphics = Graphics.FromImage(_chartImage) ' 作成した図の入るBitMapオブジェクトから、新しいGraphicオブジェクトを作成
 
         ' Integer division snaps the corner to a multiple of 160. For example, 350 becomes 320, so
@@ -168,10 +168,6 @@ Partial Public Class ChildForm_Read
         ' the next frame.
         bmp.Dispose()
 
-        color_temp = 1
-
-        bmp = BitmapHolder.Current
-
     End Sub
     Private Sub HandleMouseMove(sender As Object, e As EventArgs) Handles PictureBox_Clone.Click
 
@@ -186,7 +182,7 @@ Partial Public Class ChildForm_Read
 
         _imageSize = ((_chartWidth \ 160) + (_chartHeight \ 160 * 32))
         _chartImage.Dispose()
-        _chartImage = BitmapCast.ToBitmap(SCREEN_VIEW_3232.Image.Clone())
+        _chartImage = DirectCast(SCREEN_VIEW_3232.Image.Clone(), Bitmap)
         _cloneGraphics = Graphics.FromImage(_chartImage) ' 作成した図の入るBitMapオブジェクトから、新しいGraphicオブジェクトを作成
 
         ' The corner snaps to a multiple of 160, the same as in RenderScaledImage, so the clicked
@@ -201,8 +197,6 @@ Partial Public Class ChildForm_Read
 
         If PictureBox_Clone.Image IsNot Nothing Then PictureBox_Clone.Image.Dispose()
         PictureBox_Clone.Image = New Bitmap(_chartImage)
-
-        PointReset.Reset(pos_mouse)
     End Sub
 
 End Class
