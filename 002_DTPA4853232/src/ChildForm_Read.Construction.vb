@@ -25,20 +25,20 @@ Partial Public Class ChildForm_Read
     ''' CByte throws OverflowException for a stored value outside 0 to 255.
     ''' </summary>
     Dim _deviceId As Byte = CByte(PackedResourceReader.ReadInt32(7230))
-    Dim _blockIndex As Byte = CByte(PackedResourceReader.ReadInt32(7234))
+    Dim _progress As Byte = CByte(PackedResourceReader.ReadInt32(7234))
     Dim _scale As New Scale
     Dim _basePath As String = Application.StartupPath
     Dim _fileCounter As Integer = PackedResourceReader.ReadInt32(7238)
-    Dim _isEnabled As Boolean = PackedResourceReader.ReadInt32(7242) <> 0
-    Dim _elapsedSeconds As Double = PackedResourceReader.ReadDouble(7246)
+    Dim _logWriterOpen As Boolean = PackedResourceReader.ReadInt32(7242) <> 0
+    Dim _spinnerSpeed As Double = PackedResourceReader.ReadDouble(7246)
     Dim _receivedBytes As New List(Of Byte)
-    Dim _repeatCount As Integer = PackedResourceReader.ReadInt32(7254)
+    Dim _receivedCount As Integer = PackedResourceReader.ReadInt32(7254)
     Dim _dataBuffer As Byte() = New Byte(PackedResourceReader.ReadInt32(7258) - 1) {}
     Dim _chartImage As New Bitmap(PackedResourceReader.ReadInt32(7262), PackedResourceReader.ReadInt32(7266))
     Dim _chartPen As New Pen(Color.AliceBlue, PackedResourceReader.ReadSingle(7270))
-    Dim _chartWidth As Integer = PackedResourceReader.ReadInt32(7274)
-    Dim _chartHeight As Integer = PackedResourceReader.ReadInt32(7278)
-    Dim _imageSize As Integer = PackedResourceReader.ReadInt32(7282)
+    Dim _clickX As Integer = PackedResourceReader.ReadInt32(7274)
+    Dim _clickY As Integer = PackedResourceReader.ReadInt32(7278)
+    Dim _selectedPixel As Integer = PackedResourceReader.ReadInt32(7282)
     Dim _channel As Byte = CByte(PackedResourceReader.ReadInt32(7286))
 
     ''' <summary>

@@ -50,8 +50,8 @@ Partial Public Class ChildForm_Read
 
 		' Both views use 32bpp ARGB bitmaps sized to their picture boxes, since SetPixel and
 		' Graphics.FromImage refuse indexed bitmaps.
-		_cloneBitmap = New Bitmap(SCREEN_VIEW_3232.Size.Width, SCREEN_VIEW_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
-		SCREEN_VIEW_3232.Image = _cloneBitmap
+		_screenBitmap = New Bitmap(SCREEN_VIEW_3232.Size.Width, SCREEN_VIEW_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
+		SCREEN_VIEW_3232.Image = _screenBitmap
 
 		_originBitmap = New Bitmap(PictureBox_ORIGIN_3232.Size.Width, PictureBox_ORIGIN_3232.Size.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 		PictureBox_ORIGIN_3232.Image = _originBitmap
@@ -62,7 +62,7 @@ Partial Public Class ChildForm_Read
 		' The range values are held in hundredths, so 2550 displays as "25.5".
 		LB_REF_MIN.Text = Format(_minRange / 100, "0.0").ToString
 		LB_REF_MAX.Text = Format(_maxRange / 100, "0.0").ToString
-		MetroProgressSpinner1.Speed = _elapsedSeconds
+		MetroProgressSpinner1.Speed = _spinnerSpeed
 
 		Try
 			_saveDirectory = _basePath & "NET_TRANSFER"
@@ -138,7 +138,7 @@ Partial Public Class ChildForm_Read
 
 
     'COM CLOSE
-    Private Sub ReleaseDevices(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClosePort(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Try
             If MetroProgressSpinner1.Spinning Then
@@ -148,8 +148,8 @@ Partial Public Class ChildForm_Read
 			If Timer_Block.Enabled Then Timer_Block.Stop()
 
 
-            ' Resetting the block index makes the next read start again from block 0.
-            _blockIndex = &H0
+            ' Resetting the progress makes the bar start again from 0.
+            _progress = &H0
 
 
 			If (SerialPort1.IsOpen) Then
@@ -174,8 +174,8 @@ Partial Public Class ChildForm_Read
         If CheckBox_FILE_SAVE.CheckState = CheckState.Checked Then
             ' The folder name is the date, then two-digit hour, minute and second, then "_SCRN"; a
             ' capture at 9:05:03 ends in "090503_SCRN".
-            _comPortName = String.Concat(New String() {_saveDirectory, Format(Date.Now, "yyyyMMdd"), Format(Date.Now.Hour, "00"), Format(Date.Now.Minute, "00"), Format(Date.Now.Second, "00"), "_SCRN"})
-            LB_SAVE_PATH.Text = _comPortName
+            _logFilePath = String.Concat(New String() {_saveDirectory, Format(Date.Now, "yyyyMMdd"), Format(Date.Now.Hour, "00"), Format(Date.Now.Minute, "00"), Format(Date.Now.Second, "00"), "_SCRN"})
+            LB_SAVE_PATH.Text = _logFilePath
 		Else
             LB_SAVE_PATH.Text = _saveDirectory
             ' Turning saving off resets the file counter to 100.

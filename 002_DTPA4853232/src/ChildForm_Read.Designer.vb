@@ -479,7 +479,7 @@ Partial Class ChildForm_Read
         AddHandler Me.Timer_EN_BT.Tick, AddressOf Me.EnableTimerTick
         AddHandler Me.BT_ID_INC.Click, AddressOf Me.IncrementId
         AddHandler Me.BT_ID_DEC.Click, AddressOf Me.DecrementId
-        AddHandler Me.Bt_COM_CLOSE.Click, AddressOf Me.ReleaseDevices
+        AddHandler Me.Bt_COM_CLOSE.Click, AddressOf Me.ClosePort
         AddHandler Me.CheckBox_FILE_SAVE.CheckedChanged, AddressOf Me.UpdateSavePath
         Me.ResumeLayout(False)
 

@@ -66,9 +66,9 @@ Partial Public Class ChildForm_Read
             LB_PIXEL_MAX.Text = Format(SourceValues.Max, StringResourceReader.ReadString(3105)).ToString
             LB_PIXEL_AVE.Text = Format(SourceValues.Average, StringResourceReader.ReadString(3105)).ToString
             LB_PIXEL_MIN.Text = Format(SourceValues.Min, StringResourceReader.ReadString(3105)).ToString
-            LB_PIXELNUM.Text = _imageSize
-            ' If _imageSize is outside SourceValues, this throws and the log write is skipped.
-            LB_PIXEL_POINT.Text = Format(SourceValues(_imageSize), StringResourceReader.ReadString(3105)).ToString
+            LB_PIXELNUM.Text = _selectedPixel
+            ' If _selectedPixel is outside SourceValues, this throws and the log write is skipped.
+            LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), StringResourceReader.ReadString(3105)).ToString
             If CheckBox_FILE_SAVE.CheckState = PackedResourceReader.ReadInt32(5516) Then
                 Dim writestr As String()
                 writestr = New String(PackedResourceReader.ReadInt32(5520) - 1) {}
@@ -87,14 +87,14 @@ Partial Public Class ChildForm_Read
                 ' The counter wraps back so its formatted width stays bounded.
                 If _fileCounter >= PackedResourceReader.ReadInt32(5560) Then _fileCounter = PackedResourceReader.ReadInt32(5564)
                 Try
-                    _isEnabled = PackedResourceReader.ReadInt32(5568) <> 0
-                    ' The file named by _comPortName is opened and closed for every frame. The
+                    _logWriterOpen = PackedResourceReader.ReadInt32(5568) <> 0
+                    ' The file named by _logFilePath is opened and closed for every frame. The
                     ' Boolean chooses append or overwrite, and a write failure is shown.
-                    _logWriter = New StreamWriter(_comPortName, PackedResourceReader.ReadInt32(5572) <> 0, System.Text.Encoding.ASCII)
+                    _logWriter = New StreamWriter(_logFilePath, PackedResourceReader.ReadInt32(5572) <> 0, System.Text.Encoding.ASCII)
                     _logWriter.WriteLine(Strdata)
                     _logWriter.Flush()
                     _logWriter.Close()
-                    _isEnabled = PackedResourceReader.ReadInt32(5576) <> 0
+                    _logWriterOpen = PackedResourceReader.ReadInt32(5576) <> 0
                 Catch ex As Exception
                     Dim DR As DialogResult = MessageBox.Show(ex.ToString())
                 End Try

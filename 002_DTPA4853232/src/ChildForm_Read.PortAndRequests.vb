@@ -119,7 +119,7 @@ Partial Public Class ChildForm_Read
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
         Else
-            _blockIndex = 0
+            _progress = 0
             _channel = 0
             StartPolling()
         End If
@@ -128,9 +128,9 @@ Partial Public Class ChildForm_Read
 
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
     ''' <summary>
-    ''' Locks every port and request control until StartEnableTimer turns them back on.
+    ''' Locks every port and request control until StopRequests turns them back on.
     ''' </summary>
-    Private Sub UpdateControlStates(sender As Object, e As EventArgs) Handles BT_Request_Repeat.Click
+    Private Sub RequestRepeat(sender As Object, e As EventArgs) Handles BT_Request_Repeat.Click
         If (SerialPort1.IsOpen = True) Then
             BT_ID_DEC.Enabled = False
             BT_ID_INC.Enabled = False
@@ -139,7 +139,7 @@ Partial Public Class ChildForm_Read
             Bt_COM_CLOSE.Enabled = False
             BT_Request_Once.Enabled = False
             BT_Request_Repeat.Enabled = False
-            _blockIndex = 0
+            _progress = 0
             ' If a cycle is already running, the controls stay disabled and no new request is
             ' sent.
             If (Timer_Block.Enabled = False) Then
@@ -166,23 +166,23 @@ Partial Public Class ChildForm_Read
         Timer_Block.Stop()
         SyncLock _receivedBytes
             _receivedBytes.Clear()
-            _repeatCount = 0
+            _receivedCount = 0
         End SyncLock
         _packetIndex = 0
         ' Asks for 2 blocks per request, so 264 reply bytes are expected.
-        _sequenceNumber = 2
+        _requestSize = 2
         Dim selow As UShort
         ' With _packetIndex reset to 0 this is Base_Address_DTPH_REQUEST itself; each later packet
         ' would move 2 registers on.
         selow = Base_Address_DTPH_REQUEST + _packetIndex * 2
-        SendRequest(selow, _sequenceNumber)
+        SendRequest(selow, _requestSize)
         Timer_Block.Interval = 100
         Timer_Block.Start()
         MetroProgressSpinner1.Spinning = True
     End Sub
 
 
-    Private Sub StartEnableTimer(sender As Object, e As EventArgs) Handles BT_Stop.Click
+    Private Sub StopRequests(sender As Object, e As EventArgs) Handles BT_Stop.Click
 
         BT_Request_Once.Enabled = True
         BT_Request_Repeat.Enabled = True
@@ -200,8 +200,8 @@ Partial Public Class ChildForm_Read
     End Sub
 
     Private Overloads Sub OnFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The log writer is closed only when _isEnabled is set.
-        If (_isEnabled = True) Then
+        ' The log writer is closed only when _logWriterOpen is set.
+        If (_logWriterOpen = True) Then
             Try
                 _logWriter.Close()
             Catch ex As Exception
@@ -217,13 +217,13 @@ Partial Public Class ChildForm_Read
         _offsetValue = (_maxRange - _minRange)
         ' "/" gives a Double, which is rounded when stored in the UShort. With min 0 and max 4095:
         ' 4095 / 256 = 15.996, stored as 16.
-        _pixelAvgValue = (_maxRange - _minRange) / 256
+        _levelStep = (_maxRange - _minRange) / 256
 
         Dim i As Integer
         For i = 0 To 255 Step 1
             ' 256 entries, index 0 to 255. With min 0 and step 16 they are 0, 16, ..., 4080, so
             ' the last entry need not reach _maxRange.
-            _lookupTable(i) = _minRange + (_pixelAvgValue * i)
+            _lookupTable(i) = _minRange + (_levelStep * i)
         Next
         i = 0
     End Sub

@@ -31,7 +31,7 @@ Partial Public Class ChildForm_Read
                             _receivedBytes.AddRange(_receiveBuffer)
                             ' This is the running total of bytes appended since the last check, and
                             ' VerifyFrameCrc compares it with _dataLength.
-                            _repeatCount += _bytesAvailable
+                            _receivedCount += _bytesAvailable
                         End SyncLock
                     End While
                 End If
@@ -50,22 +50,22 @@ Partial Public Class ChildForm_Read
                 ' Each packet fills its own 256-byte slot. For example, packet 3 goes to offset
                 ' 768 and the next request asks for address &H400.
                 Array.Copy(_dataBuffer, 0, _rawBytes, _packetIndex * 256, 256)
-                _sequenceNumber = &HFF
+                _requestSize = &HFF
                 _packetIndex += &H1
                 address = &H0 + _packetIndex * &H100
-                SendRequest(address, _sequenceNumber)
-                _blockIndex += 12
+                SendRequest(address, _requestSize)
+                _progress += 12
                 UpdateProgressBar()
 
             ElseIf _packetIndex = 7 Then
                 Array.Copy(_dataBuffer, 0, _rawBytes, _packetIndex * 256, 256)
-                _sequenceNumber = &HFF
+                _requestSize = &HFF
                 _packetIndex += &H1
                 ' After packet 7 the address goes back to 0 for the ninth request, whose data is
                 ' stored at 2048.
                 address = &H0
-                SendRequest(address, _sequenceNumber)
-                _blockIndex = 100
+                SendRequest(address, _requestSize)
+                _progress = 100
                 UpdateProgressBar()
             ElseIf _packetIndex = 8 Then
                 ' The ninth packet lands at offset 2048, so _rawBytes must hold at least 2304
@@ -83,7 +83,7 @@ Partial Public Class ChildForm_Read
         Else
             ' A failed check resets progress and restarts polling, discarding the packets already
             ' read.
-            _blockIndex = &H1
+            _progress = &H1
             UpdateProgressBar()
             StartPolling()
         End If
@@ -95,7 +95,7 @@ Partial Public Class ChildForm_Read
         SyncLock _receivedBytes
             ' Only an exact byte count passes; a short reply or extra bytes discard everything
             ' received and count as a failure.
-            If _repeatCount = _dataLength Then
+            If _receivedCount = _dataLength Then
                 _receivedBytes.CopyTo(0, _dataBuffer, 0, _dataLength)
                 _computedCrc = CalcCRC16(_dataBuffer, _dataLength - &H4I)
                 ' The received check value is two bytes, high byte first, at _dataLength - 4 and
@@ -105,14 +105,14 @@ Partial Public Class ChildForm_Read
                 _receivedCrc = _receivedCrc Or _dataBuffer(_dataLength - &H3I)
 
                 _receivedBytes.Clear()
-                _repeatCount = 0
+                _receivedCount = 0
                 If _computedCrc = _receivedCrc Then
                     Return (1)
                 Else
                     Return (0)
                 End If
             Else
-                _repeatCount = 0
+                _receivedCount = 0
                 _receivedBytes.Clear()
                 Return (0)
             End If
@@ -123,8 +123,8 @@ Partial Public Class ChildForm_Read
     Private Sub UpdateProgressBar()
 
         ' The clamp keeps the bar value within 100 when the +12 steps overshoot.
-        If _blockIndex > 100 Then _blockIndex = 100
-        ProgressBar_COM.Value = _blockIndex
+        If _progress > 100 Then _progress = 100
+        ProgressBar_COM.Value = _progress
 
     End Sub
 
@@ -134,9 +134,9 @@ Partial Public Class ChildForm_Read
         ' packet 0.
         Timer_skip.Stop()
         _packetIndex = 0
-        _sequenceNumber = &HFF
+        _requestSize = &HFF
         Dim address As UInt16 = &H0 + _packetIndex * &H100
-        SendRequest(address, _sequenceNumber)
+        SendRequest(address, _requestSize)
         Timer_Block.Interval = 200
         Timer_Block.Start()
     End Sub

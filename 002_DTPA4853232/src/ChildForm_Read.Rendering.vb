@@ -147,7 +147,7 @@ Partial Public Class ChildForm_Read
 
         ' Integer division snaps the corner to a multiple of 160. For example, 350 becomes 320, so
         ' the highlight covers a whole block.
-        _cloneGraphics.DrawRectangle(_chartPen, (_chartWidth \ 160) * 160, (_chartHeight \ 160) * 160, 160, 160)
+        _cloneGraphics.DrawRectangle(_chartPen, (_clickX \ 160) * 160, (_clickY \ 160) * 160, 160, 160)
         _cloneGraphics.Dispose()
 
         ' A copy is shown, so later drawing on _chartImage does not change what PictureBox_Clone
@@ -169,31 +169,31 @@ Partial Public Class ChildForm_Read
         bmp.Dispose()
 
     End Sub
-    Private Sub HandleMouseMove(sender As Object, e As EventArgs) Handles PictureBox_Clone.Click
+    Private Sub SelectPixel(sender As Object, e As EventArgs) Handles PictureBox_Clone.Click
 
 
         Dim pos_mouse As Point
 
         pos_mouse = Me.PointToClient(New Point(MousePosition.X, MousePosition.Y)) 'マウスの絶対座標をフォームの相対座標に変換
 
-        _chartWidth = pos_mouse.X - PackedResourceReader.ReadInt32(6124)
-        _chartHeight = pos_mouse.Y - PackedResourceReader.ReadInt32(6128)
+        _clickX = pos_mouse.X - PackedResourceReader.ReadInt32(6124)
+        _clickY = pos_mouse.Y - PackedResourceReader.ReadInt32(6128)
 
 
-        _imageSize = ((_chartWidth \ 160) + (_chartHeight \ 160 * 32))
+        _selectedPixel = ((_clickX \ 160) + (_clickY \ 160 * 32))
         _chartImage.Dispose()
         _chartImage = DirectCast(SCREEN_VIEW_3232.Image.Clone(), Bitmap)
         _cloneGraphics = Graphics.FromImage(_chartImage) ' 作成した図の入るBitMapオブジェクトから、新しいGraphicオブジェクトを作成
 
         ' The corner snaps to a multiple of 160, the same as in RenderScaledImage, so the clicked
         ' block is outlined.
-        _cloneGraphics.DrawRectangle(_chartPen, (_chartWidth \ 160) * 160, (_chartHeight \ 160) * 160, 160, 160)
+        _cloneGraphics.DrawRectangle(_chartPen, (_clickX \ 160) * 160, (_clickY \ 160) * 160, 160, 160)
         _cloneGraphics.Dispose()
 
-        LB_PIXELNUM.Text = _imageSize
+        LB_PIXELNUM.Text = _selectedPixel
         ' The format gives at least two whole digits and eight decimals, so 1.5 shows as
         ' "01.50000000".
-        LB_PIXEL_POINT.Text = Format(SourceValues(_imageSize), "00.00000000").ToString
+        LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), "00.00000000").ToString
 
         If PictureBox_Clone.Image IsNot Nothing Then PictureBox_Clone.Image.Dispose()
         PictureBox_Clone.Image = New Bitmap(_chartImage)

@@ -111,7 +111,7 @@ Partial Public Class ChildForm_Read
     ''' here.
     ''' </summary>
     Dim _originBitmap As Bitmap
-    Dim _cloneBitmap As Bitmap
+    Dim _screenBitmap As Bitmap
 
     Dim _computedCrc As UInt16
     Dim _receivedCrc As UInt16
@@ -119,9 +119,9 @@ Partial Public Class ChildForm_Read
     ''' Byte, like the device ID, so a counter kept here throws on reaching 256 unless it is reset
     ''' or wrapped by hand.
     ''' </summary>
-    Dim _sequenceNumber As Byte
+    Dim _requestSize As Byte
     Dim _packetIndex As Byte
-    Dim _comPortName As String
+    Dim _logFilePath As String
     Dim _saveDirectory As String
 
     Dim _logWriter As System.IO.StreamWriter
@@ -135,7 +135,7 @@ Partial Public Class ChildForm_Read
     ' ※キャンバス（描画先）の宣言
     Private _cloneGraphics As System.Drawing.Graphics
 
-    Dim _pixelAvgValue As UInt16
+    Dim _levelStep As UInt16
 
     ''' <summary>
     ''' Signed, unlike the UInt16 range limits, so it can carry a negative offset.
