@@ -168,9 +168,9 @@ Rescan:
         Next
         If (ComboBox_COMLIST.Items.Count > 0) Then
             ComboBox_COMLIST.SelectedIndex = 0                                  ' 這裡可以進行一次連接的
-            Dim button As DialogResult = MessageBox.Show("連接埠:搜索成功", "搜索串口")
+            MessageBox.Show("連接埠:搜索成功", "搜索串口")
         ElseIf (ComboBox_COMLIST.Items.Count = 0) Then
-            Dim button As DialogResult = MessageBox.Show("無發現設備請重新設置COM連接埠")
+            MessageBox.Show("無發現設備請重新設置COM連接埠")
         End If
     End Sub
 
@@ -182,7 +182,7 @@ Rescan:
 
                 ' Pressing open while already open closes the port first, then reopens the
                 ' selected one.
-                Dim button As DialogResult = MessageBox.Show("再次點擊開啟連接結果錯誤,將自動關閉連接埠")
+                MessageBox.Show("再次點擊開啟連接結果錯誤,將自動關閉連接埠")
             End If
             If (ComboBox_COMLIST.Items.Count > 0) Then                                       '如果發現可用的連接埠
                 ' If no item is selected, ToString throws and the Catch reports the failure.
@@ -193,11 +193,11 @@ Rescan:
             Else
                 _LB_COM_STATUS.Text = "未連線"
 
-                Dim button As DialogResult = MessageBox.Show("未找到可用連接埠")
+                MessageBox.Show("未找到可用連接埠")
             End If
         Catch ex As Exception
             _LB_COM_STATUS.Text = "未連線"
-            Dim button As DialogResult = MessageBox.Show("由於無效參數,開啟串口連接失敗,請使用搜索樹連接埠")
+            MessageBox.Show("由於無效參數,開啟串口連接失敗,請使用搜索樹連接埠")
         End Try
     End Sub
 
@@ -226,7 +226,7 @@ Rescan:
 
             Timer_ID_WRITE.Start()
         Else
-            Dim button As DialogResult = MessageBox.Show("請連接好連接埠")
+            MessageBox.Show("請連接好連接埠")
         End If
     End Sub
 
@@ -247,7 +247,7 @@ Rescan:
             sendGetSerialID(&H0, Tmp)
             Timer_READ.Start()                                          '啟動Timer 顯示讀取 等待OK和 Error
         Else
-            Dim button As DialogResult = MessageBox.Show("請連接好連接埠")
+            MessageBox.Show("請連接好連接埠")
         End If
     End Sub
 
@@ -259,7 +259,7 @@ Rescan:
             ' With no ports, setting index 0 throws and the Catch shows the no-port message.
             ComboBox_COMLIST.SelectedIndex = 0
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show("未找到可用連接埠")
+            MessageBox.Show("未找到可用連接埠")
         End Try
 
         Try
@@ -267,7 +267,7 @@ Rescan:
             Thread_serialRead.IsBackground = True
             Thread_serialRead.Start()
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
     End Sub
 
@@ -298,7 +298,7 @@ Rescan:
             SerialPort1.Write(eventData_Array, 0, 8)
 
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
     End Sub
 
@@ -324,7 +324,7 @@ Rescan:
 
             ' 啟動事件1
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
     End Sub
 
@@ -347,7 +347,7 @@ Rescan:
                 LB_TEMPREAD.Text = CurrentID & "號站寫入失敗"
             End If
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
 
         ' Clearing the flag keeps an earlier success from passing the next check.
@@ -372,7 +372,7 @@ Rescan:
                 LB_IDWRITE.Text = CurrentID & "寫入失敗"
             End If
         Catch ex As Exception
-            Dim button As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
 
         ID_SET_ok = False

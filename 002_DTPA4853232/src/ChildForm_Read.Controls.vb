@@ -44,7 +44,7 @@ Partial Public Class ChildForm_Read
 
 
 		Catch EX As Exception
-			Dim DR As DialogResult = MessageBox.Show( "DATA_CONNECT_FAIL")
+			MessageBox.Show("DATA_CONNECT_FAIL")
 		End Try
 
 
@@ -70,10 +70,10 @@ Partial Public Class ChildForm_Read
 			_basePath = My.Settings.SAVEFILE_PATH
 
 			If Not Directory.Exists(_saveDirectory) Then
-				Dim di As DirectoryInfo = Directory.CreateDirectory(_saveDirectory)
+				Directory.CreateDirectory(_saveDirectory)
 			End If
 		Catch ex As Exception
-			Dim DR As DialogResult = MessageBox.Show(ex.ToString())
+			MessageBox.Show(ex.ToString())
 		End Try
 
 
@@ -82,7 +82,7 @@ Partial Public Class ChildForm_Read
 			_captureThread.IsBackground = True
 			_captureThread.Start()
 		Catch ex As Exception
-			Dim DR As DialogResult = MessageBox.Show(ex.ToString())
+			MessageBox.Show(ex.ToString())
 		End Try
 
 		' DoubleBuffered is protected on these controls, so it can only be set through reflection;

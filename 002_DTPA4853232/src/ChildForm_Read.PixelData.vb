@@ -49,7 +49,7 @@ Partial Public Class ChildForm_Read
             ListView_Temp_3232.Items.Clear()
             For YY = PackedResourceReader.ReadInt32(5488) To PackedResourceReader.ReadInt32(5512) Step PackedResourceReader.ReadInt32(5508)
                 _currentItem = New ListViewItem(CStr(YY))
-                Dim li As ListViewItem = Me.ListView_Temp_3232.Items.Add(_currentItem)
+                Me.ListView_Temp_3232.Items.Add(_currentItem)
                 j = PackedResourceReader.ReadInt32(5492) * YY
                 For k As Integer = PackedResourceReader.ReadInt32(5496) To PackedResourceReader.ReadInt32(5504) Step PackedResourceReader.ReadInt32(5500)
                     ' Items(YY) only finds the row just added while YY matches that row's index
@@ -96,12 +96,12 @@ Partial Public Class ChildForm_Read
                     _logWriter.Close()
                     _logWriterOpen = PackedResourceReader.ReadInt32(5576) <> 0
                 Catch ex As Exception
-                    Dim DR As DialogResult = MessageBox.Show(ex.ToString())
+                    MessageBox.Show(ex.ToString())
                 End Try
 
             End If
         Catch ex As Exception
-            Dim DR As DialogResult = MessageBox.Show(ex.ToString())
+            MessageBox.Show(ex.ToString())
         End Try
 
         temp_int_i16 = PackedResourceReader.ReadInt32(5580)

@@ -17,7 +17,7 @@ Partial Public Class ChildForm_Read
             ' An already open port is closed and then reopened on the selected name.
             If (SerialPort1.IsOpen = True) Then
                 SerialPort1.Close()
-                Dim h As DialogResult = MessageBox.Show("COM Port was busy!")
+                MessageBox.Show("COM Port was busy!")
             End If
 
             If ComboBox1.Items.Count > 0 Then
@@ -26,14 +26,14 @@ Partial Public Class ChildForm_Read
                 Label_COM.Text = "Port Open"
             Else
                 Label_COM.Text = "Port Closed"
-                Dim h As DialogResult = MessageBox.Show("Try again")
+                MessageBox.Show("Try again")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
                 Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
             End If
         Catch ex As Exception
             Label_COM.Text = "Port Closed"
-            Dim h As DialogResult = MessageBox.Show("Port connection is already open." & vbCrLf & "Please disconnect it from other applications and try again!")
+            MessageBox.Show("Port connection is already open." & vbCrLf & "Please disconnect it from other applications and try again!")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
@@ -58,18 +58,18 @@ Partial Public Class ChildForm_Read
         ComboBox1.Items.Clear()
 
         For Each port In System.IO.Ports.SerialPort.GetPortNames
-            Dim k As Integer = ComboBox1.Items.Add(port)
+            ComboBox1.Items.Add(port)
         Next
 
         If ComboBox1.Items.Count > 0 Then
             ComboBox1.SelectedIndex = 0
-            Dim t As DialogResult = MessageBox.Show("Select Port and connect!", "Notification")
+            MessageBox.Show("Select Port and connect!", "Notification")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
         If ComboBox1.Items.Count = 0 Then
-            Dim y As DialogResult = MessageBox.Show("Kết nối Model vầo máy trạm và nhấn nút Find COM Port")
+            MessageBox.Show("Kết nối Model vầo máy trạm và nhấn nút Find COM Port")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
@@ -107,7 +107,7 @@ Partial Public Class ChildForm_Read
 
     Private Sub RequestOnce(sender As Object, e As EventArgs) Handles BT_Request_Once.Click
         If (SerialPort1.IsOpen = False) Then
-            Dim y As DialogResult = MessageBox.Show("Chưa kết nối cổng COM!")
+            MessageBox.Show("Chưa kết nối cổng COM!")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
@@ -153,7 +153,7 @@ Partial Public Class ChildForm_Read
 
 
         Else
-            Dim y As DialogResult = MessageBox.Show("Chưa kết nối cổng COM!")
+            MessageBox.Show("Chưa kết nối cổng COM!")
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths

@@ -26,7 +26,7 @@ Partial Public Class ChildForm_Read
                     While SerialPort1.BytesToRead
                         _bytesAvailable = SerialPort1.BytesToRead
                         _receiveBuffer = New Byte(_bytesAvailable - 1) {}
-                        Dim iTemp1 As Integer = SerialPort1.Read(_receiveBuffer, 0, _bytesAvailable)
+                        SerialPort1.Read(_receiveBuffer, 0, _bytesAvailable)
                         SyncLock _receivedBytes
                             _receivedBytes.AddRange(_receiveBuffer)
                             ' This is the running total of bytes appended since the last check, and

@@ -160,7 +160,7 @@ Partial Public Class ChildForm_Read
                 PictureBox_expansion.Image = SCREEN_VIEW_3232.Image
             Catch ex As Exception
                 ' The failure is shown to the user instead of being passed up.
-                Dim result_a = MessageBox.Show(ex.ToString)
+                MessageBox.Show(ex.ToString)
             End Try
         End If
 

@@ -111,7 +111,7 @@ Public Class Scale
         Catch ex As Exception
             ' The error is only shown. Execution continues and the partly filled image is
             ' returned.
-            Dim result As DialogResult = MessageBox.Show(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
         '将托管数组中的数据复制到非托管内存指针
         '将定长的 32 位 (4 字节) 带符号整数数组从托管内存指针 pixels 复制到非托管内存指针 array_ptr1。
