@@ -27,16 +27,12 @@ Partial Public Class ChildForm_Read
             Else
                 Label_COM.Text = "Port Closed"
                 MessageBox.Show("Try again")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
                 Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
             End If
         Catch ex As Exception
             Label_COM.Text = "Port Closed"
             MessageBox.Show("Port connection is already open." & vbCrLf & "Please disconnect it from other applications and try again!")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End Try
 
 
@@ -45,9 +41,7 @@ Partial Public Class ChildForm_Read
     Private Sub FindComPorts(sender As Object, e As EventArgs) Handles Bt_Find_COM.Click
         ' Port list is not rebuilt while a request cycle is running.
         If Timer_Block.Enabled = True Then
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
         ' The open port is closed because the list is refilled and the selection goes back to the
         ' first port.
@@ -64,15 +58,11 @@ Partial Public Class ChildForm_Read
         If ComboBox1.Items.Count > 0 Then
             ComboBox1.SelectedIndex = 0
             MessageBox.Show("Select Port and connect!", "Notification")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
         If ComboBox1.Items.Count = 0 Then
             MessageBox.Show("Kết nối Model vầo máy trạm và nhấn nút Find COM Port")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
     End Sub
 
@@ -108,16 +98,12 @@ Partial Public Class ChildForm_Read
     Private Sub RequestOnce(sender As Object, e As EventArgs) Handles BT_Request_Once.Click
         If (SerialPort1.IsOpen = False) Then
             MessageBox.Show("Chưa kết nối cổng COM!")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
         ' A running Timer_Block means a request cycle is already in progress, so the click is
         ' ignored.
         If Timer_Block.Enabled = True Then
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         Else
             _progress = 0
             _channel = 0
@@ -126,7 +112,6 @@ Partial Public Class ChildForm_Read
 
     End Sub
 
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     ''' <summary>
     ''' Locks every port and request control until StopRequests turns them back on.
     ''' </summary>
@@ -146,17 +131,13 @@ Partial Public Class ChildForm_Read
                 _channel = 0
                 StartPolling()
             Else
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
                 Exit Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             End If
 
 
         Else
             MessageBox.Show("Chưa kết nối cổng COM!")
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
             Exit Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         End If
     End Sub
 #End Region
@@ -212,7 +193,6 @@ Partial Public Class ChildForm_Read
         _captureThread.Abort()
         SerialPort1.Close()
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub BuildLookupTable()
         _offsetValue = (_maxRange - _minRange)
         ' "/" gives a Double, which is rounded when stored in the UShort. With min 0 and max 4095:
@@ -227,7 +207,6 @@ Partial Public Class ChildForm_Read
         Next
         i = 0
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub IncrementMinReference(sender As Object, e As EventArgs) Handles BT_INC_MIN.Click
         ' Both references stay within 0 to 4095 inclusive; every change rebuilds the table.
         If _minRange < 4095 Then
