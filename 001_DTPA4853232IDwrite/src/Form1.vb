@@ -278,14 +278,12 @@ Rescan:
             eventLen = ID_T * 5 + 8
             ' Stale bytes in the driver buffer would otherwise be counted toward eventLen.
             SerialPort1.DiscardInBuffer()               '每次發送新命令之前，先清空一次緩沖資料
-            ' The station number goes through a string and back to Byte, so 32 becomes "32" and
-            ' then 32 again.
-            eventData_Array(0) = CurrentID.ToString()
-            eventData_Array(1) = (1).ToString()
+            eventData_Array(0) = CurrentID
+            eventData_Array(1) = 1
             ' Shift binds tighter than And, so this is the high byte of the address.
             eventData_Array(2) = ID_ADDR >> 8 And &HFF
             eventData_Array(3) = ID_ADDR And &HFF
-            eventData_Array(4) = (1).ToString()
+            eventData_Array(4) = 1
             eventData_Array(5) = ID_T
 
             '計算資料CRC檢查值
@@ -308,12 +306,12 @@ Rescan:
             eventLen = 8
             SerialPort1.DiscardInBuffer()               '每次發送新命令之前，先清空一次緩沖資料
 
-            eventData_Array(0) = (0).ToString()
-            eventData_Array(1) = (0).ToString()              '長度H
-            eventData_Array(2) = (8).ToString()                  '長度L
-            eventData_Array(3) = (0).ToString()
-            eventData_Array(4) = (1).ToString()
-            eventData_Array(5) = ID_NEW.ToString()
+            eventData_Array(0) = 0
+            eventData_Array(1) = 0              '長度H
+            eventData_Array(2) = 8                  '長度L
+            eventData_Array(3) = 0
+            eventData_Array(4) = 1
+            eventData_Array(5) = ID_NEW
 
             '計算資料CRC檢查值
             crc = CalcCRC16(eventData_Array, 6)

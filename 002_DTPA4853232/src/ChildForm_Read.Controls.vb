@@ -31,7 +31,7 @@ Partial Public Class ChildForm_Read
 			Dim strs As String
 			Dim ps() As String = SerialPort.GetPortNames
 			For i As Integer = 0 To ps.Length - 1
-				strs = CStr(ps(i))
+				strs = ps(i)
 				ComboBox1.Items.Add(strs)
 			Next i
 
@@ -60,8 +60,8 @@ Partial Public Class ChildForm_Read
 		BuildLookupTable()
 
 		' The range values are held in hundredths, so 2550 displays as "25.5".
-		LB_REF_MIN.Text = Format(_minRange / 100, "0.0").ToString
-		LB_REF_MAX.Text = Format(_maxRange / 100, "0.0").ToString
+		LB_REF_MIN.Text = Format(_minRange / 100, "0.0")
+		LB_REF_MAX.Text = Format(_maxRange / 100, "0.0")
 		MetroProgressSpinner1.Speed = _spinnerSpeed
 
 		Try

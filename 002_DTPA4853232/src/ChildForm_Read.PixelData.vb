@@ -34,7 +34,7 @@ Partial Public Class ChildForm_Read
             ' done on Int16, so a high byte that reaches the sign bit gives a negative reading.
             temp_int_i16 <<= PackedResourceReader.ReadInt32(5444)
             ave = (temp_int_i16 + write_int_i16) / PackedResourceReader.ReadSingle(5448)
-            LB_SENSOR.Text = Format(ave, StringResourceReader.ReadString(3105)).ToString
+            LB_SENSOR.Text = Format(ave, StringResourceReader.ReadString(3105))
             For YY = PackedResourceReader.ReadInt32(5452) To PackedResourceReader.ReadInt32(5484) Step PackedResourceReader.ReadInt32(5480)
                 ' Each pixel takes two bytes at a fixed stride, so _rawBytes must be long enough
                 ' for the last YY or the loop throws.
@@ -54,7 +54,7 @@ Partial Public Class ChildForm_Read
                 For k As Integer = PackedResourceReader.ReadInt32(5496) To PackedResourceReader.ReadInt32(5504) Step PackedResourceReader.ReadInt32(5500)
                     ' Items(YY) only finds the row just added while YY matches that row's index
                     ' after Clear.
-                    Me.ListView_Temp_3232.Items(YY).SubItems.Add(Format(SourceValues(k + j), StringResourceReader.ReadString(3118)).ToString) '接收的数据
+                    Me.ListView_Temp_3232.Items(YY).SubItems.Add(Format(SourceValues(k + j), StringResourceReader.ReadString(3118))) '接收的数据
                     ' Lets the form handle other messages while the grid fills, so other events
                     ' can run mid-update.
                     Application.DoEvents()
@@ -63,12 +63,12 @@ Partial Public Class ChildForm_Read
             Next
             Me.ListView_Temp_3232.EndUpdate()
             ' These figures cover the whole SourceValues array.
-            LB_PIXEL_MAX.Text = Format(SourceValues.Max, StringResourceReader.ReadString(3105)).ToString
-            LB_PIXEL_AVE.Text = Format(SourceValues.Average, StringResourceReader.ReadString(3105)).ToString
-            LB_PIXEL_MIN.Text = Format(SourceValues.Min, StringResourceReader.ReadString(3105)).ToString
+            LB_PIXEL_MAX.Text = Format(SourceValues.Max, StringResourceReader.ReadString(3105))
+            LB_PIXEL_AVE.Text = Format(SourceValues.Average, StringResourceReader.ReadString(3105))
+            LB_PIXEL_MIN.Text = Format(SourceValues.Min, StringResourceReader.ReadString(3105))
             LB_PIXELNUM.Text = _selectedPixel
             ' If _selectedPixel is outside SourceValues, this throws and the log write is skipped.
-            LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), StringResourceReader.ReadString(3105)).ToString
+            LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), StringResourceReader.ReadString(3105))
             If CheckBox_FILE_SAVE.CheckState = PackedResourceReader.ReadInt32(5516) Then
                 Dim writestr As String()
                 writestr = New String(PackedResourceReader.ReadInt32(5520) - 1) {}

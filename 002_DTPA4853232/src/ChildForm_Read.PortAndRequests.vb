@@ -76,14 +76,12 @@ Partial Public Class ChildForm_Read
             ' Stale bytes from an earlier reply are dropped so they cannot be read as part of this
             ' reply.
             SerialPort1.DiscardInBuffer()
-            ' The ToString result is converted back to a Byte on assignment, so this stores the
-            ' device id unchanged.
-            _frameBuffer(0) = _deviceId.ToString
-            _frameBuffer(1) = Function_Request._03H.ToString
+            _frameBuffer(0) = _deviceId
+            _frameBuffer(1) = Function_Request._03H
             ' Register address goes high byte first, then low byte.
             _frameBuffer(2) = (Param_Addr_byte >> 8) And &HFF
             _frameBuffer(3) = Param_Addr_byte And &HFF
-            _frameBuffer(4) = (0).ToString
+            _frameBuffer(4) = 0
             _frameBuffer(5) = Num_Byte_Request_byte
             ' CRC covers only the first 6 bytes; the two CRC bytes follow it, low byte first.
             _computedCrc = CalcCRC16(_frameBuffer, 6)
@@ -212,7 +210,7 @@ Partial Public Class ChildForm_Read
         If _minRange < 4095 Then
             _minRange += 1
             ' "000" pads the scaled value to at least three digits after rounding.
-            LB_REF_MIN.Text = Format(_minRange / Global.Resources.PackedResourceReader.ReadDouble(6420), "000").ToString
+            LB_REF_MIN.Text = Format(_minRange / Global.Resources.PackedResourceReader.ReadDouble(6420), "000")
             BuildLookupTable()
 
         End If
@@ -222,7 +220,7 @@ Partial Public Class ChildForm_Read
     Private Sub DecrementMinReference(sender As Object, e As EventArgs) Handles BT_DEC_MIN.Click
         If _minRange > 0 Then
             _minRange -= 1
-            LB_REF_MIN.Text = Format(_minRange / Global.Resources.PackedResourceReader.ReadDouble(6436), "000").ToString
+            LB_REF_MIN.Text = Format(_minRange / Global.Resources.PackedResourceReader.ReadDouble(6436), "000")
             BuildLookupTable()
         End If
     End Sub
@@ -230,7 +228,7 @@ Partial Public Class ChildForm_Read
     Private Sub IncrementMaxReference(sender As Object, e As EventArgs) Handles BT_INC_MAX.Click
         If _maxRange < 4095 Then
             _maxRange += 1
-            LB_REF_MAX.Text = Format(_maxRange / Global.Resources.PackedResourceReader.ReadDouble(6452), "000").ToString
+            LB_REF_MAX.Text = Format(_maxRange / Global.Resources.PackedResourceReader.ReadDouble(6452), "000")
             BuildLookupTable()
         End If
     End Sub
@@ -238,7 +236,7 @@ Partial Public Class ChildForm_Read
     Private Sub DecrementMaxReference(sender As Object, e As EventArgs) Handles BT_DEC_MAX.Click
         If _maxRange > 0 Then
             _maxRange -= 1
-            LB_REF_MAX.Text = Format(_maxRange / Global.Resources.PackedResourceReader.ReadDouble(6468), "000").ToString
+            LB_REF_MAX.Text = Format(_maxRange / Global.Resources.PackedResourceReader.ReadDouble(6468), "000")
             BuildLookupTable()
         End If
     End Sub

@@ -193,7 +193,7 @@ Partial Public Class ChildForm_Read
         LB_PIXELNUM.Text = _selectedPixel
         ' The format gives at least two whole digits and eight decimals, so 1.5 shows as
         ' "01.50000000".
-        LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), "00.00000000").ToString
+        LB_PIXEL_POINT.Text = Format(SourceValues(_selectedPixel), "00.00000000")
 
         If PictureBox_Clone.Image IsNot Nothing Then PictureBox_Clone.Image.Dispose()
         PictureBox_Clone.Image = New Bitmap(_chartImage)

@@ -4,7 +4,7 @@
 Public Module Function_Request
 
     ''' <summary>
-    ''' Function 03h, read registers. A number, so that its ToString is "3".
+    ''' Function 03h, read registers.
     ''' </summary>
     Public Const _03H As Byte = &H3
 
