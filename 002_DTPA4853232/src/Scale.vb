@@ -62,7 +62,7 @@ Public Class Scale
             Select Case type
                 Case 0
                     '最邻近
-                    Dim x_scale, y_scale, p_scache_x, p_scache_y As Integer
+                    Dim x_scale, y_scale As Integer
                     For p_y As Integer = 0 To imageH_int - 1
                         For p_x As Integer = 0 To imageW_int - 1
                             ' Int truncates, so at ratio 2 target column 5 maps to 2.5 and reads
@@ -74,7 +74,7 @@ Public Class Scale
                     Next
                 Case 1
                     '双线性插值
-                    Dim p_dfX, p_dfY, p_dfX0, p_dfY0, x_scale, y_scale As Single
+                    Dim p_dfX, p_dfY, p_dfX0, p_dfY0 As Single
                     Dim p_X0, p_x1, p_y0, p_y1 As Integer
                     For p_y As Integer = 0 To imageH_int - 1
                         For p_x As Integer = 0 To imageW_int - 1
