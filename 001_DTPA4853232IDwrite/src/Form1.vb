@@ -15,7 +15,7 @@ Public Class Form1
 
     Dim crc As UShort
     Dim rx_crc As UShort
-    Dim Tmp As Byte
+    Dim ReadCount As Byte
     Dim Thread_serialRead As Thread = New Thread(AddressOf serialRead)
 
     Dim RecDataLen As UShort
@@ -242,9 +242,9 @@ Rescan:
             LB_TEMPREAD.Text = ""
             ProgressBar_READ.Value = 0                                      '顯示圖表開始
             ' 啟動事件1
-            Tmp = 0
+            ReadCount = 0
 
-            sendGetSerialID(&H0, Tmp)
+            sendGetSerialID(&H0, ReadCount)
             Timer_READ.Start()                                          '啟動Timer 顯示讀取 等待OK和 Error
         Else
             MessageBox.Show("請連接好連接埠")

@@ -24,24 +24,24 @@ Partial Public Class ChildForm_Read
     Private Sub ProcessPixelData()
         Dim j As UInt16
         Dim YY As UInt16
-        Dim temp_int_i16 As Int16
-        Dim write_int_i16 As Int16
-        Dim ave As Single
+        Dim high As Int16
+        Dim low As Int16
+        Dim sensorValue As Single
         Try
-            temp_int_i16 = _rawBytes(PackedResourceReader.ReadInt32(5436))
-            write_int_i16 = _rawBytes(PackedResourceReader.ReadInt32(5440))
+            high = _rawBytes(PackedResourceReader.ReadInt32(5436))
+            low = _rawBytes(PackedResourceReader.ReadInt32(5440))
             ' Each reading is a high byte shifted left plus a low byte, then scaled. The shift is
             ' done on Int16, so a high byte that reaches the sign bit gives a negative reading.
-            temp_int_i16 <<= PackedResourceReader.ReadInt32(5444)
-            ave = (temp_int_i16 + write_int_i16) / PackedResourceReader.ReadSingle(5448)
-            LB_SENSOR.Text = Format(ave, StringResourceReader.ReadString(3105))
+            high <<= PackedResourceReader.ReadInt32(5444)
+            sensorValue = (high + low) / PackedResourceReader.ReadSingle(5448)
+            LB_SENSOR.Text = Format(sensorValue, StringResourceReader.ReadString(3105))
             For YY = PackedResourceReader.ReadInt32(5452) To PackedResourceReader.ReadInt32(5484) Step PackedResourceReader.ReadInt32(5480)
                 ' Each pixel takes two bytes at a fixed stride, so _rawBytes must be long enough
                 ' for the last YY or the loop throws.
-                temp_int_i16 = _rawBytes(PackedResourceReader.ReadInt32(5456) * YY + PackedResourceReader.ReadInt32(5460))
-                write_int_i16 = _rawBytes(PackedResourceReader.ReadInt32(5464) * YY + PackedResourceReader.ReadInt32(5468))
-                temp_int_i16 <<= PackedResourceReader.ReadInt32(5472)
-                SourceValues(YY) = (temp_int_i16 + write_int_i16) / PackedResourceReader.ReadSingle(5476)
+                high = _rawBytes(PackedResourceReader.ReadInt32(5456) * YY + PackedResourceReader.ReadInt32(5460))
+                low = _rawBytes(PackedResourceReader.ReadInt32(5464) * YY + PackedResourceReader.ReadInt32(5468))
+                high <<= PackedResourceReader.ReadInt32(5472)
+                SourceValues(YY) = (high + low) / PackedResourceReader.ReadSingle(5476)
             Next
 
             Call RenderScaledImage()
@@ -75,7 +75,7 @@ Partial Public Class ChildForm_Read
                 writestr(PackedResourceReader.ReadInt32(5524)) = Format(_fileCounter, StringResourceReader.ReadString(3129))
                 writestr(PackedResourceReader.ReadInt32(5528)) = Format(DateTime.Now, StringResourceReader.ReadString(3146))
                 writestr(PackedResourceReader.ReadInt32(5532)) = StringResourceReader.ReadString(3187)
-                writestr(PackedResourceReader.ReadInt32(5536)) = ave.ToString
+                writestr(PackedResourceReader.ReadInt32(5536)) = sensorValue.ToString
                 writestr(PackedResourceReader.ReadInt32(5540)) = StringResourceReader.ReadString(3194)
                 ' The line holds the counter, time stamp and sensor temperature, then each pixel
                 ' value followed by a separator.
@@ -104,11 +104,11 @@ Partial Public Class ChildForm_Read
             MessageBox.Show(ex.ToString())
         End Try
 
-        temp_int_i16 = PackedResourceReader.ReadInt32(5580)
-        write_int_i16 = PackedResourceReader.ReadInt32(5584)
+        high = PackedResourceReader.ReadInt32(5580)
+        low = PackedResourceReader.ReadInt32(5584)
         j = PackedResourceReader.ReadInt32(5588)
         YY = PackedResourceReader.ReadInt32(5592)
-        ave = PackedResourceReader.ReadSingle(5596)
+        sensorValue = PackedResourceReader.ReadSingle(5596)
     End Sub
 
 #End Region

@@ -128,17 +128,17 @@ Partial Public Class ChildForm_Read
         '画像の取得とBitmapオブジェクトの生成
         Dim bmp As New Bitmap(PictureBox_ORIGIN_3232.Image)
 
-        Dim color_temp As Byte = 0
+        Dim scaleType As Byte = 0
         _scale.sca_ratio = 5
 
         If (CheckBox_Interpolation_3232.Checked = True) Then
             ' The interpolation check box picks the smoothed enlargement (1) or the plain one (0).
-            color_temp = 1
+            scaleType = 1
         Else
-            color_temp = 0
+            scaleType = 0
         End If
 
-        SCREEN_VIEW_3232.Image = _scale.Scale_Inter(bmp, color_temp)
+        SCREEN_VIEW_3232.Image = _scale.Scale_Inter(bmp, scaleType)
         ' The highlight is drawn on a clone, so SCREEN_VIEW_3232 keeps an unmarked image. Each
         ' redraw starts clean and drops the old rectangle.
         _chartImage.Dispose()
